@@ -107,9 +107,9 @@ Public Class Form1
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
-        ' Approval is detected by "Approved" anywhere in the short message. Other outcomes show no
-        ' dialog; the status and message boxes carry the result.
-        If InStr(TextBox17.Text, "Approved") > 0 Then
+        ' Approval is detected by "Approved", in any case, anywhere in the short message. Other
+        ' outcomes show no dialog; the status and message boxes carry the result.
+        If InStr(TextBox17.Text, "Approved", CompareMethod.Text) > 0 Then
 
 
             ' Reaching here means the gateway approved but the local save failed, so the card was

@@ -431,9 +431,8 @@ Public Class transactions
                 result &= "Transaction Errors = " & Context.ToString() & vbCr
             End If
         End If
-        ' The log line uses this instance's TRANSACTIONID and AMT, not trxn. The instance must
-        ' hold the sale's values before calling, or CDbl(AMT) has no sale amount to convert.
-        log_transaction(TRANSACTIONID, CDbl(AMT), "V", NAMEONCARD, CUSTOMEREMAIL, CUSTOMERPHONE)
+        ' The log line carries the voided number trxn, with this instance's AMT (0 when unset).
+        log_transaction(trxn, CDbl(AMT), "V", NAMEONCARD, CUSTOMEREMAIL, CUSTOMERPHONE)
         Return result
     End Function
     ''' <summary>
