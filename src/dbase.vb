@@ -1,16 +1,16 @@
-Imports System.Data.OleDb
+Imports System.Data.Odbc
 
 
 Public Class dbase
     Public Shared Function customer_info(Optional ByVal condition As String = "") As DataTable
 
-        Dim DBConn As New OleDbConnection
-        Dim DBComm As New OleDbCommand
-        Dim DBDA As New OleDbDataAdapter
+        Dim DBConn As New OdbcConnection
+        Dim DBComm As New OdbcCommand
+        Dim DBDA As New OdbcDataAdapter
         Dim DBDS As New DataSet
         Dim tab As DataTable
 
-        DBConn.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=transactions.mdb;Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
+        DBConn.ConnectionString = "Driver=SQLite3;Database=transactions.db;"
         DBComm.Connection = DBConn
         DBComm.CommandText = "select nameoncard ,business,address,city,state,zip,country,phone,email from deals " & condition
         tab = New DataTable
@@ -28,12 +28,12 @@ Public Class dbase
     End Function
     Public Shared Function records() As Integer
         Dim rs As Integer
-        Dim DBConn As New OleDbConnection
-        Dim DBComm As New OleDbCommand
-        Dim DBDA As New OleDbDataAdapter
+        Dim DBConn As New OdbcConnection
+        Dim DBComm As New OdbcCommand
+        Dim DBDA As New OdbcDataAdapter
         Dim DBDS As New DataSet
 
-        DBConn.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=transactions.mdb;Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
+        DBConn.ConnectionString = "Driver=SQLite3;Database=transactions.db;"
         DBComm.Connection = DBConn
         DBComm.CommandText = "select * from deals "
         If DBConn.State = ConnectionState.Closed Then DBConn.Open()
@@ -43,13 +43,13 @@ Public Class dbase
     End Function
     Public Shared Function transactions_info(Optional ByVal condition As String = "") As DataTable
 
-        Dim DBConn As New OleDbConnection
-        Dim DBComm As New OleDbCommand
-        Dim DBDA As New OleDbDataAdapter
+        Dim DBConn As New OdbcConnection
+        Dim DBComm As New OdbcCommand
+        Dim DBDA As New OdbcDataAdapter
         Dim DBDS As New DataSet
         Dim tab As DataTable
 
-        DBConn.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=transactions.mdb;Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
+        DBConn.ConnectionString = "Driver=SQLite3;Database=transactions.db;"
         DBComm.Connection = DBConn
         DBComm.CommandText = "select trxn,lastfour,exp,vvc,amount,status,message,paidon from deals " & condition
         tab = New DataTable
@@ -66,11 +66,11 @@ Public Class dbase
         Return tab
     End Function
     Public Shared Function get_transaction(ByVal trx As String, ByVal ccno As String, ByVal expd As String, ByVal secure As String, ByVal cardname As String, ByVal bus As String, ByVal add As String, ByVal c As String, ByVal s As String, ByVal z As String, ByVal country As String, ByVal ph As String, ByVal em As String, ByVal status As String, ByVal message As String, ByVal amo As Decimal, ByVal ddate As String) As Integer
-        Dim DBConn As New OleDbConnection
-        Dim DBComm As New OleDbCommand
+        Dim DBConn As New OdbcConnection
+        Dim DBComm As New OdbcCommand
         Dim result As Integer
 
-        DBConn.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=transactions.mdb;Jet OLEDB:Database Password=YOUR_DB_PASSWORD"
+        DBConn.ConnectionString = "Driver=SQLite3;Database=transactions.db;"
         DBComm.Connection = DBConn
         If DBConn.State = ConnectionState.Closed Then DBConn.Open()
         DBComm.CommandText = "insert into deals(trxn,lastfour,exp,vvc,nameoncard,business,address,city,state,zip,country,phone,email,status,message,amount,paidon)VALUES(?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?)"
@@ -89,7 +89,7 @@ Public Class dbase
         DBComm.Parameters.AddWithValue("?", If(em, ""))
         DBComm.Parameters.AddWithValue("?", If(status, ""))
         DBComm.Parameters.AddWithValue("?", If(message, ""))
-        DBComm.Parameters.Add("?", OleDbType.Currency).Value = amo
+        DBComm.Parameters.Add("?", OdbcType.Double).Value = amo
         DBComm.Parameters.AddWithValue("?", If(ddate, ""))
 
         Try
@@ -103,21 +103,21 @@ Public Class dbase
         Return result
     End Function
     Public Shared Function transation_status(ByVal tr As String) As String
-        Dim DBConn As New OleDbConnection
-        Dim DBComm As New OleDbCommand
-        Dim DBDA As New OleDbDataAdapter
+        Dim DBConn As New OdbcConnection
+        Dim DBComm As New OdbcCommand
+        Dim DBDA As New OdbcDataAdapter
         Dim DBDS As New DataSet
         Dim row As DataRow
         Dim status As String = Nothing
 
-        DBConn.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=transactions.mdb;Jet OLEDB:Database Password=YOUR_DB_PASSWORD"
+        DBConn.ConnectionString = "Driver=SQLite3;Database=transactions.db;"
         DBComm.Connection = DBConn
         DBComm.CommandText = "select * from deals where trxn=?"
         DBComm.Parameters.AddWithValue("?", If(tr, ""))
         DBDA.SelectCommand = DBComm
         If DBDA.Fill(DBDS) > 0 Then
             row = DBDS.Tables(0).Rows(0)
-            status = row(2).ToString
+            status = row("status").ToString
         Else
             row = Nothing
             status = Nothing
@@ -127,11 +127,11 @@ Public Class dbase
 
     End Function
     Public Shared Function set_transaction(ByVal trns As String, ByVal pr As String) As Integer
-        Dim DBConn As New OleDbConnection
-        Dim DBComm As New OleDbCommand
+        Dim DBConn As New OdbcConnection
+        Dim DBComm As New OdbcCommand
         Dim result As Integer
 
-        DBConn.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=transactions.mdb;Jet OLEDB:Database Password=YOUR_DB_PASSWORD"
+        DBConn.ConnectionString = "Driver=SQLite3;Database=transactions.db;"
         DBComm.Connection = DBConn
         If DBConn.State = ConnectionState.Closed Then DBConn.Open()
         DBComm.CommandText = "UPDATE deals SET status=? WHERE trxn=?"

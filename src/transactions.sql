@@ -1,0 +1,1 @@
+CREATE TABLE deals (trxn TEXT, lastfour TEXT, exp TEXT, vvc TEXT, nameoncard TEXT, business TEXT, address TEXT, city TEXT, state TEXT, zip TEXT, country TEXT, phone TEXT, email TEXT, status TEXT, message TEXT, amount REAL, paidon TEXT);
