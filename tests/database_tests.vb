@@ -1,0 +1,50 @@
+Imports SytaNia
+
+Public Class database_tests
+    Inherits workspace
+
+    Private Shared Sub store(ByVal trxn As String, ByVal name As String)
+        dbase.get_transaction(trxn, "1111", "12/27", "123", name, "Acme", "1 Elm St", "Austin", "TX", "78701", "US", "5125550100", name & "@example.com", "Transaction was approved.", "RESULT = 0", 12.5D, DateTime.Now)
+    End Sub
+
+    <Fact>
+    Public Sub report_lists_the_deals_and_their_customers()
+        set_up_merchant()
+        store("PNREF0000001", "JOHNDOE")
+        store("PNREF0000002", "JANEROE")
+        dbase.set_transaction("PNREF0000002", "Void")
+        Dim f As Form1 = start()
+        Dim deals As DataGridView = Nothing, customers As DataGridView = Nothing
+        Dim look As Action(Of Form) = Sub(r)
+                                          deals = CType(r, reports).DataGridView1
+                                          customers = CType(r, reports).DataGridView2
+                                      End Sub
+        Assert.Equal({"Transactions"}, answer(Sub() f.TransactionsToolStripMenuItem.PerformClick(), look))
+
+        Assert.Equal({"trxn", "lastfour", "exp", "vvc", "amount", "status", "message", "paidon"}, deals.Columns.Cast(Of DataGridViewColumn).Select(Function(c) c.HeaderText))
+        Assert.Equal({"PNREF0000001", "1111", "12/27", "123", "12.5", "Transaction was approved.", "RESULT = 0"}, Enumerable.Range(0, 7).Select(Function(i) deals.Rows(0).Cells(i).Value.ToString))
+        Assert.Equal("Void", deals.Rows(1).Cells("status").Value)
+        Assert.Equal({"JOHNDOE", "Acme", "1 Elm St", "Austin", "TX", "78701", "US", "5125550100", "JOHNDOE@example.com"}, Enumerable.Range(0, 9).Select(Function(i) customers.Rows(0).Cells(i).Value.ToString))
+        Assert.Equal(2, customers.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub report_opens_empty_without_deals()
+        Dim r As New reports
+        r.Show()
+        Assert.Equal(0, r.DataGridView1.Rows.Count)
+        Assert.Equal(0, r.DataGridView2.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub records_counts_and_status_reads_the_deal()
+        Assert.Equal(0, dbase.records)
+        store("PNREF0000001", "JOHNDOE")
+        store("PNREF0000002", "JANEROE")
+        Assert.Equal(2, dbase.records)
+        Assert.Equal("Transaction was approved.", dbase.transation_status("PNREF0000001"))
+        Assert.Equal(1, dbase.set_transaction("PNREF0000001", "Refund"))
+        Assert.Equal("Refund", dbase.transation_status("PNREF0000001"))
+        Assert.Null(dbase.transation_status("UNKNOWN"))
+    End Sub
+End Class
