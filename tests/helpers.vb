@@ -27,7 +27,7 @@ Public MustInherit Class workspace
     ''' </summary>
     Protected Shared Sub set_up_merchant()
         File.WriteAllLines("config.pos", {"user1", "secret", "PayPal", "vendor1"})
-        File.WriteAllLines("info.pos", {"Acme Shop", "1 Main St, Springfield", "555-0100"})
+        File.WriteAllLines("info.pos", {"Acme Shop", "1 Main St, Salem", "555-0100"})
     End Sub
 
     ''' <summary>
