@@ -3,10 +3,6 @@ Imports SytaNia
 Public Class database_tests
     Inherits workspace
 
-    Private Shared Sub store(ByVal trxn As String, ByVal name As String)
-        dbase.get_transaction(trxn, "1111", "12/27", "123", name, "Acme", "1 Elm St", "Austin", "TX", "78701", "US", "5125550100", name & "@example.com", "Transaction was approved.", "RESULT = 0", 12.5D, DateTime.Now)
-    End Sub
-
     <Fact>
     Public Sub report_lists_the_deals_and_their_customers()
         set_up_merchant()

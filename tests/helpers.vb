@@ -31,6 +31,13 @@ Public MustInherit Class workspace
     End Sub
 
     ''' <summary>
+    ''' Stores an approved deal of 12.50 the way a charge does.
+    ''' </summary>
+    Protected Shared Sub store(ByVal trxn As String, ByVal name As String)
+        SytaNia.dbase.get_transaction(trxn, "1111", "12/27", "123", name, "Acme", "1 Elm St", "Austin", "TX", "78701", "US", "5125550100", name & "@example.com", "Transaction was approved.", "RESULT = 0", 12.5D, DateTime.Now)
+    End Sub
+
+    ''' <summary>
     ''' Shows the main window as the program starts, answering the dialogs that it opens.
     ''' </summary>
     Protected Shared Function start(ParamArray replies() As Object) As SytaNia.Form1

@@ -50,7 +50,7 @@ Public Class licence_tests
     Public Sub after_ten_deals_a_charge_asks_to_activate_and_charges_nothing()
         set_up_merchant()
         For i As Integer = 1 To 10
-            dbase.get_transaction("PNREF" & i, "1111", "12/27", "123", "JOHNDOE", "", "1 Elm St", "Austin", "TX", "78701", "US", "5125550100", "", "Transaction was approved.", "", 12.5D, DateTime.Now)
+            store("PNREF" & i, "JOHNDOE")
         Next
         Dim f As Form1 = start()
         Const expired As String = "Expired: Trial period is over. Would you like to activate your software now?"
