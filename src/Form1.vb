@@ -23,12 +23,14 @@ Public Class Form1
         If check_credentials() = False Then
             Dim fm As New configuration
             fm.ShowDialog()
+            fm.Dispose()
             Exit Sub
         End If
 
         If check_business() = False Then
             Dim fm As New info
             fm.ShowDialog()
+            fm.Dispose()
             Exit Sub
         End If
         ' Once dbase.records reports ten or more, charging needs registration. The key is the
@@ -43,6 +45,7 @@ Public Class Form1
                 If MessageBox.Show("Trial period is over. Would you like to activate your software now?", "Expired", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
                     Dim fm As New activate
                     fm.ShowDialog()
+                    fm.Dispose()
                     Exit Sub
                 End If
             End If
@@ -428,6 +431,7 @@ Public Class Form1
         If check_business() = False Then
             Dim fm As New info
             fm.ShowDialog()
+            fm.Dispose()
             Exit Sub
         End If
 
@@ -538,12 +542,14 @@ Public Class Form1
         If check_credentials() = False Then
             fm = New configuration
             fm.ShowDialog()
+            fm.Dispose()
         End If
 
         'check whether the business information has been saved.
         If check_business() = False Then
             Dim frm As New info
             frm.ShowDialog()
+            frm.Dispose()
         End If
 
         If registration.check_registered(clsComputerInfo.GetProcessorId & clsComputerInfo.GetHDSerial) = False Then
@@ -585,6 +591,7 @@ Public Class Form1
     Private Sub TransactionsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TransactionsToolStripMenuItem.Click
         Dim ts As New reports
         ts.ShowDialog()
+        ts.Dispose()
 
     End Sub
 
@@ -601,12 +608,14 @@ Public Class Form1
     Private Sub MerchantCredentialsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MerchantCredentialsToolStripMenuItem.Click
         Dim fmc As New configuration
         fmc.ShowDialog()
+        fmc.Dispose()
 
     End Sub
 
     Private Sub MerchantInformationToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MerchantInformationToolStripMenuItem.Click
         Dim frm As New info
         frm.ShowDialog()
+        frm.Dispose()
 
     End Sub
 
@@ -617,6 +626,7 @@ Public Class Form1
 
             Dim actform As New activate
             actform.ShowDialog()
+            actform.Dispose()
         End If
     End Sub
 

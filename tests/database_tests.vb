@@ -10,18 +10,25 @@ Public Class database_tests
         store("PNREF0000002", "JANEROE")
         dbase.set_transaction("PNREF0000002", "Void")
         Dim f As Form1 = start()
-        Dim deals As DataGridView = Nothing, customers As DataGridView = Nothing
+        ' The grids are read while the dialog is open, since Form1 disposes it once it closes.
+        Dim headers As String() = Nothing, deal As String() = Nothing, customer As String() = Nothing
+        Dim status As Object = Nothing, customer_count As Integer
         Dim look As Action(Of Form) = Sub(r)
-                                          deals = CType(r, reports).DataGridView1
-                                          customers = CType(r, reports).DataGridView2
+                                          Dim deals As DataGridView = CType(r, reports).DataGridView1
+                                          Dim customers As DataGridView = CType(r, reports).DataGridView2
+                                          headers = deals.Columns.Cast(Of DataGridViewColumn).Select(Function(c) c.HeaderText).ToArray
+                                          deal = Enumerable.Range(0, 7).Select(Function(i) deals.Rows(0).Cells(i).Value.ToString).ToArray
+                                          status = deals.Rows(1).Cells("status").Value
+                                          customer = Enumerable.Range(0, 9).Select(Function(i) customers.Rows(0).Cells(i).Value.ToString).ToArray
+                                          customer_count = customers.Rows.Count
                                       End Sub
         Assert.Equal({"Transactions"}, answer(Sub() f.TransactionsToolStripMenuItem.PerformClick(), look))
 
-        Assert.Equal({"trxn", "lastfour", "exp", "vvc", "amount", "status", "message", "paidon"}, deals.Columns.Cast(Of DataGridViewColumn).Select(Function(c) c.HeaderText))
-        Assert.Equal({"PNREF0000001", "1111", "12/27", "123", "12.5", "Transaction was approved.", "RESULT = 0"}, Enumerable.Range(0, 7).Select(Function(i) deals.Rows(0).Cells(i).Value.ToString))
-        Assert.Equal("Void", deals.Rows(1).Cells("status").Value)
-        Assert.Equal({"JOHNDOE", "Acme", "1 Elm St", "Austin", "TX", "78701", "US", "5125550100", "JOHNDOE@example.com"}, Enumerable.Range(0, 9).Select(Function(i) customers.Rows(0).Cells(i).Value.ToString))
-        Assert.Equal(2, customers.Rows.Count)
+        Assert.Equal({"trxn", "lastfour", "exp", "vvc", "amount", "status", "message", "paidon"}, headers)
+        Assert.Equal({"PNREF0000001", "1111", "12/27", "123", "12.5", "Transaction was approved.", "RESULT = 0"}, deal)
+        Assert.Equal("Void", status)
+        Assert.Equal({"JOHNDOE", "Acme", "1 Elm St", "Austin", "TX", "78701", "US", "5125550100", "JOHNDOE@example.com"}, customer)
+        Assert.Equal(2, customer_count)
     End Sub
 
     <Fact>
