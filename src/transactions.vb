@@ -327,52 +327,54 @@ Public Class transactions
                 Me.L_LONGMESSAGE = L_LONGMESSAGE & "Fraud Response:" & vbCr & "Pre-Filters (PREFPSMSG) = " & fraudResponse.PreFpsMsg & vbCr & "Post-Filters (POSTFPSMSG) = " & fraudResponse.PostFpsMsg & vbCr
             End If
 
-            'CHECKING DUPLICATE TRANSACTION
-            If trxnResponse.Duplicate = "1" Then
-                duplicate = "Duplicate Transaction"
-            Else
-                duplicate = "Not a Duplicate Transaction"
-            End If
+            If Not (trxnResponse) Is Nothing Then
+                'CHECKING DUPLICATE TRANSACTION
+                If trxnResponse.Duplicate = "1" Then
+                    duplicate = "Duplicate Transaction"
+                Else
+                    duplicate = "Not a Duplicate Transaction"
+                End If
 
-            Me.L_LONGMESSAGE = L_LONGMESSAGE & duplicate & vbCr
+                Me.L_LONGMESSAGE = L_LONGMESSAGE & duplicate & vbCr
 
-            'LETTING USER KNOW THE RESULT
-            Dim user_message As String
-            ' Negative results come first and show the raw code. Any value not listed falls
-            ' through to the gateway's own RespMsg.
-            Select Case trxnResponse.Result
-                Case Is < 0
-                    user_message = "There was an error processing your transaction.  Please contact Customer Service." & Environment.NewLine & "Error: " & trxnResponse.Result.ToString()
-                Case 1, 26
-                    user_message = "Account configuration issue.  Please verify your login credentials."
-                Case 0
-                    user_message = "Transaction was approved."
-                Case 12
-                    user_message = "Transaction was declined."
-                Case 13
-                    user_message = "Transaction is pending. Contact Customer Service to complete your order."
-                Case 23, 24
-                    user_message = "Invalid credit card information. Please re-enter."
-                Case 125
-                    user_message = "Transactions has been declined. Contact Customer Service."
-                Case 126
-                    ' For 126 the customer is asked to re-enter if either the address or the zip
-                    ' AVS result is anything but "Y". Only a double match gives the review
-                    ' message.
-                    If trxnResponse.AVSAddr <> "Y" Or trxnResponse.AVSZip <> "Y" Then
-                        user_message = "Billing information does not match.  Please re-enter."
-                    Else
+                'LETTING USER KNOW THE RESULT
+                Dim user_message As String
+                ' Negative results come first and show the raw code. Any value not listed falls
+                ' through to the gateway's own RespMsg.
+                Select Case trxnResponse.Result
+                    Case Is < 0
+                        user_message = "There was an error processing your transaction.  Please contact Customer Service." & Environment.NewLine & "Error: " & trxnResponse.Result.ToString()
+                    Case 1, 26
+                        user_message = "Account configuration issue.  Please verify your login credentials."
+                    Case 0
+                        user_message = "Transaction was approved."
+                    Case 12
+                        user_message = "Transaction was declined."
+                    Case 13
+                        user_message = "Transaction is pending. Contact Customer Service to complete your order."
+                    Case 23, 24
+                        user_message = "Invalid credit card information. Please re-enter."
+                    Case 125
+                        user_message = "Transactions has been declined. Contact Customer Service."
+                    Case 126
+                        ' For 126 the customer is asked to re-enter if either the address or the zip
+                        ' AVS result is anything but "Y". Only a double match gives the review
+                        ' message.
+                        If trxnResponse.AVSAddr <> "Y" Or trxnResponse.AVSZip <> "Y" Then
+                            user_message = "Billing information does not match.  Please re-enter."
+                        Else
+                            user_message = "Transaction is Under Review. We will notify you via e-mail if accepted."
+                        End If
+                    Case 127
                         user_message = "Transaction is Under Review. We will notify you via e-mail if accepted."
-                    End If
-                Case 127
-                    user_message = "Transaction is Under Review. We will notify you via e-mail if accepted."
-                Case Else
-                    user_message = trxnResponse.RespMsg
-            End Select
-            ' The short message is only set when a response came back. Otherwise it keeps whatever
-            ' value it had before.
-            L_SHORTMESSAGE = user_message
-            Me.L_LONGMESSAGE = Me.L_LONGMESSAGE & "User Message (RESPMSG) = " & user_message & vbCr & "System Message (TRXNRESPONSE.RESPMSG) = " & trxnResponse.RespMsg
+                    Case Else
+                        user_message = trxnResponse.RespMsg
+                End Select
+                ' The short message is only set when a transaction response came back. Otherwise it
+                ' keeps whatever value it had before.
+                L_SHORTMESSAGE = user_message
+                Me.L_LONGMESSAGE = Me.L_LONGMESSAGE & "User Message (RESPMSG) = " & user_message & vbCr & "System Message (TRXNRESPONSE.RESPMSG) = " & trxnResponse.RespMsg
+            End If
 
         End If
 
@@ -380,7 +382,7 @@ Public Class transactions
 
         Dim Context As Context = Response.TransactionContext
 
-        If Not (Context) Is Nothing And Context.getErrorCount() > 0 Then
+        If Not (Context) Is Nothing AndAlso Context.getErrorCount() > 0 Then
             L_LONGMESSAGE = L_LONGMESSAGE & "Transaction Context Errors: " & Context.ToString() & vbCr
         End If
 
@@ -427,7 +429,7 @@ Public Class transactions
 
             result &= PayflowUtility.GetStatus(Response) & vbCr
             Dim Context As Context = Response.TransactionContext
-            If Not (Context) Is Nothing And Context.getErrorCount() > 0 Then
+            If Not (Context) Is Nothing AndAlso Context.getErrorCount() > 0 Then
                 result &= "Transaction Errors = " & Context.ToString() & vbCr
             End If
         End If
