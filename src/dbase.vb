@@ -17,13 +17,16 @@ Public Class dbase
         If DBConn.State = ConnectionState.Closed Then DBConn.Open()
         DBDA.SelectCommand = DBComm
 
-        If DBDA.Fill(DBDS) > 0 Then
-            tab.Clear()
-            tab = DBDS.Tables(0)
-        Else
-            tab = Nothing
-        End If
-        If DBConn.State = ConnectionState.Open Then DBConn.Close()
+        Try
+            If DBDA.Fill(DBDS) > 0 Then
+                tab.Clear()
+                tab = DBDS.Tables(0)
+            Else
+                tab = Nothing
+            End If
+        Finally
+            If DBConn.State = ConnectionState.Open Then DBConn.Close()
+        End Try
         Return tab
     End Function
     Public Shared Function records() As Integer
@@ -56,13 +59,16 @@ Public Class dbase
         If DBConn.State = ConnectionState.Closed Then DBConn.Open()
         DBDA.SelectCommand = DBComm
 
-        If DBDA.Fill(DBDS) > 0 Then
-            tab.Clear()
-            tab = DBDS.Tables(0)
-        Else
-            tab = Nothing
-        End If
-        If DBConn.State = ConnectionState.Open Then DBConn.Close()
+        Try
+            If DBDA.Fill(DBDS) > 0 Then
+                tab.Clear()
+                tab = DBDS.Tables(0)
+            Else
+                tab = Nothing
+            End If
+        Finally
+            If DBConn.State = ConnectionState.Open Then DBConn.Close()
+        End Try
         Return tab
     End Function
     Public Shared Function get_transaction(ByVal trx As String, ByVal ccno As String, ByVal expd As String, ByVal secure As String, ByVal cardname As String, ByVal bus As String, ByVal add As String, ByVal c As String, ByVal s As String, ByVal z As String, ByVal country As String, ByVal ph As String, ByVal em As String, ByVal status As String, ByVal message As String, ByVal amo As Decimal, ByVal ddate As String) As Integer
@@ -77,7 +83,7 @@ Public Class dbase
         DBComm.Parameters.AddWithValue("?", If(trx, ""))
         DBComm.Parameters.AddWithValue("?", If(ccno, ""))
         DBComm.Parameters.AddWithValue("?", If(expd, ""))
-        DBComm.Parameters.AddWithValue("?", If(secure, ""))
+        DBComm.Parameters.AddWithValue("?", "")
         DBComm.Parameters.AddWithValue("?", If(cardname, ""))
         DBComm.Parameters.AddWithValue("?", If(bus, ""))
         DBComm.Parameters.AddWithValue("?", If(add, ""))
@@ -140,6 +146,7 @@ Public Class dbase
         Try
             result = DBComm.ExecuteNonQuery
         Catch ex As Exception
+            MsgBox(ex.Message)
             If DBConn.State = ConnectionState.Open Then DBConn.Close()
             result = 0
         End Try

@@ -25,7 +25,7 @@ Public Class database_tests
         Assert.Equal({"Transactions"}, answer(Sub() f.TransactionsToolStripMenuItem.PerformClick(), look))
 
         Assert.Equal({"trxn", "lastfour", "exp", "vvc", "amount", "status", "message", "paidon"}, headers)
-        Assert.Equal({"PNREF0000001", "1111", "12/27", "123", "12.5", "Transaction was approved.", "RESULT = 0"}, deal)
+        Assert.Equal({"PNREF0000001", "1111", "12/27", "", "12.5", "Transaction was approved.", "RESULT = 0"}, deal)
         Assert.Equal("Void", status)
         Assert.Equal({"JOHNDOE", "Acme", "1 Elm St", "Austin", "TX", "78701", "US", "5125550100", "JOHNDOE@example.com"}, customer)
         Assert.Equal(2, customer_count)
