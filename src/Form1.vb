@@ -292,7 +292,7 @@ Public Class Form1
                 fname = Mid(temp, 1, temp.IndexOf("/"))
 
                 'reverse name if needed
-                temp = Mid(temp, temp.IndexOf("/") + 2, temp.Length) & Mid(temp, 1, temp.IndexOf("/"))
+                temp = Mid(temp, temp.IndexOf("/") + 2, temp.Length) & " " & Mid(temp, 1, temp.IndexOf("/"))
                 TextBox6.Text = temp 'Name on card
 
                 'expiration date

@@ -31,7 +31,7 @@ Public Class mainform_tests
         Dim f As Form1 = start()
         f.TextBox1.Text = "4111111111111111^DOE/JOHN^2712101?;4111111111111111=2712?"
         Assert.Equal("4111111111111111", f.TextBox1.Text)
-        Assert.Equal("JOHNDOE", f.TextBox6.Text)
+        Assert.Equal("JOHN DOE", f.TextBox6.Text)
         Assert.Equal("JOHN", f.TextBox7.Text)
         Assert.Equal("DOE", f.TextBox8.Text)
         Assert.Equal("12", f.TextBox3.Text)
