@@ -460,7 +460,7 @@ Public Class transactions
         result = result & "Response = " & resp & vbCr
         Dim context As String = api.TransactionContext.ToString()
         ' Errors from the SDK context are only added when its text is non-empty.
-        If Not (context) Is Nothing And context.Length > 0 Then
+        If Not (context) Is Nothing AndAlso context.Length > 0 Then
             result = result & "Transaction Errors from SDK = " & context & vbCr
         End If
         result = result & "Status: " + PayflowUtility.GetStatus(resp) & vbCr
