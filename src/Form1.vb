@@ -260,7 +260,6 @@ Public Class Form1
     ''' </summary>
     Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged
 
-        Dim expmmyy As String
         Dim mm As String
         Dim yy As String
         Dim Ccvalue As String
@@ -288,8 +287,8 @@ Public Class Form1
 
                 'seperate full name
                 temp = Mid(Ccvalue, 1, Ccvalue.IndexOf("^"))
-                lname = Mid(temp, temp.IndexOf("/") + 2)
-                fname = Mid(temp, 1, temp.IndexOf("/"))
+                fname = Mid(temp, temp.IndexOf("/") + 2)
+                lname = Mid(temp, 1, temp.IndexOf("/"))
 
                 'reverse name if needed
                 temp = Mid(temp, temp.IndexOf("/") + 2, temp.Length) & " " & Mid(temp, 1, temp.IndexOf("/"))
@@ -297,17 +296,15 @@ Public Class Form1
 
                 'expiration date
                 Ccvalue = Mid(Ccvalue, Ccvalue.IndexOf("^") + 2, 4)
-                expmmyy = Mid(Ccvalue, 3, 2)
+                mm = Mid(Ccvalue, 3, 2)
                 yy = Mid(Ccvalue, 1, 2)
 
-                mm = expmmyy + yy
-
-                TextBox3.Text = expmmyy
+                TextBox3.Text = mm
                 TextBox4.Text = yy
 
                 'firstname lastname
-                TextBox7.Text = lname
-                TextBox8.Text = fname
+                TextBox7.Text = fname
+                TextBox8.Text = lname
                 'select card type
                 If Mid(ccnumber, 1, 1) = "4" Then
                     ComboBox1.SelectedIndex = 4
