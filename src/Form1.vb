@@ -218,8 +218,6 @@ Public Class Form1
         Dim iCheckSum As Integer = 0       'Checksum
         Dim iDigit As Integer              'Digit
         Dim iDigitValue As Integer         'Value of digit
-        Dim iTensDigit As Integer          'Tens digit value for Checksum
-        Dim iOnesDigit As Integer          'Ones digit value for Checksum
         Dim cDigit As Char                 'First Data Element
         Dim iLen As Integer                'Length of sCCNumber
         Dim iCalc As Integer               'To calculate individual digit
@@ -421,7 +419,6 @@ Public Class Form1
         Dim baddress As String = Nothing
         Dim bphone As String = Nothing
         Dim total As Double = Nothing
-        Dim sp As String = Nothing
         Dim printtext As String = Nothing
 
 
@@ -445,9 +442,6 @@ Public Class Form1
             FileClose(3)
         End Try
 
-        total = 0
-
-        sp = Nothing
         ' The total is re-read from the box at print time, so a reprint shows whatever the box
         ' holds then. Str gives a leading space and no fixed decimals: 12.50 prints as " 12.5".
         total = Val(TextBox19.Text)
