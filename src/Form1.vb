@@ -468,11 +468,11 @@ Public Class Form1
             sDefaultPrinter = s.PrinterName
         End If
 
-        Dim text1 As New printer(printtext, sDefaultPrinter)
+        Dim receipt As New printer(printtext, sDefaultPrinter)
 
-        text1.Font = New Font("Tahoma", 12)
+        receipt.Font = New Font("Tahoma", 12)
 
-        text1.Print()
+        receipt.Print()
 
 
     End Sub
