@@ -284,9 +284,8 @@ Public Class transactions
 
 
         'SHIPPING INFO
-        Dim shipTo As New ShipTo()
-        ' The new ShipTo is replaced by a copy of billTo, so shipping always equals billing.
-        shipTo = billTo.Copy()
+        ' Shipping is a copy of billTo, so it always equals billing.
+        Dim shipTo As ShipTo = billTo.Copy()
 
         invoice.ShipTo = shipTo
 
