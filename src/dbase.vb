@@ -13,13 +13,11 @@ Public Class dbase
         DBConn.ConnectionString = "Driver=SQLite3;Database=transactions.db;"
         DBComm.Connection = DBConn
         DBComm.CommandText = "select nameoncard ,business,address,city,state,zip,country,phone,email from deals " & condition
-        tab = New DataTable
         If DBConn.State = ConnectionState.Closed Then DBConn.Open()
         DBDA.SelectCommand = DBComm
 
         Try
             If DBDA.Fill(DBDS) > 0 Then
-                tab.Clear()
                 tab = DBDS.Tables(0)
             Else
                 tab = Nothing
@@ -55,13 +53,11 @@ Public Class dbase
         DBConn.ConnectionString = "Driver=SQLite3;Database=transactions.db;"
         DBComm.Connection = DBConn
         DBComm.CommandText = "select trxn,lastfour,exp,vvc,amount,status,message,paidon from deals " & condition
-        tab = New DataTable
         If DBConn.State = ConnectionState.Closed Then DBConn.Open()
         DBDA.SelectCommand = DBComm
 
         Try
             If DBDA.Fill(DBDS) > 0 Then
-                tab.Clear()
                 tab = DBDS.Tables(0)
             Else
                 tab = Nothing
